@@ -1165,8 +1165,9 @@ Namespace ASP
             ctrl.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf __BuildControl__control8))
             ' This is the inline style on the panel's wrapper element. height: 92% resolves
             ' against the parent's height, so it only takes effect when the parent has a defined
-            ' height.
-            CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 100%; box-sizing:border-box; height:92%; padding:0px;")
+            ' height. Where the UpdatePanel does not implement IAttributeAccessor (Mono) the
+            ' style is left out.
+            TryCast(CObj(ctrl), IAttributeAccessor)?.SetAttribute("style", "width: 100%; box-sizing:border-box; height:92%; padding:0px;")
             ctrl.ID = "UpdParameter"
             result = ctrl
             Return result

@@ -1,0 +1,8 @@
+-- Supplier evaluation bands of the Parameter Settings page. VMN_SLNO keeps the order the bands were saved in.
+CREATE TABLE IF NOT EXISTS STORE_SUPPLYER_EVAL_PARAMETERS (
+    VMN_SLNO SERIAL PRIMARY KEY,
+    VMC_TYPE VARCHAR(2) NOT NULL,
+    VMN_RANGEFROM INTEGER NOT NULL,
+    VMN_RANGETO INTEGER NOT NULL,
+    VMN_WEIGHTAGE INTEGER NOT NULL
+);
