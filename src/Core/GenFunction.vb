@@ -24,7 +24,16 @@ Namespace Cylaza.Sysatro.CAS.Core
             ScriptManager.RegisterStartupScript(page, page.GetType(), script, script, Not hasScriptTags)
         End Sub
 
+        ''' <summary>
+        ''' Sends a browser whose session holds no signed-in user to the sign-in page that the
+        ''' SignInPage setting names, with this page's address to come back to. The redirect ends
+        ''' the request, so the caller reads no data.
+        ''' </summary>
         Public Sub CheckSession()
+            Dim context As HttpContext = HttpContext.Current
+            If context.Session("UserId") Is Nothing Then
+                context.Response.Redirect(ConfigurationManager.AppSettings("SignInPage") + "?ReturnUrl=" + HttpUtility.UrlEncode(context.Request.RawUrl))
+            End If
         End Sub
     End Class
 End Namespace

@@ -9,7 +9,7 @@ Public Class LoadTests
         ' type nor the values give the order.
         Dim rows As String() = AllRows(100).Reverse().ToArray()
         StoreRows(rows)
-        Dim shown As Dictionary(Of String, String) = Fields(NewClient().GetStringAsync(PageUrl).Result)
+        Dim shown As Dictionary(Of String, String) = Fields(SignedInClient().GetStringAsync(PageUrl).Result)
         For t As Integer = 0 To 3
             Dim type As String = Types(t)
             Dim ofType As String() = rows.Where(Function(r) r.StartsWith(type)).ToArray()
@@ -25,7 +25,7 @@ Public Class LoadTests
     <Fact>
     Public Sub TypeWithFewerThanFourRowsShowsLoadErrorAndKeepsEarlierTypes()
         StoreRows(AllRows(100).Where(Function(r, i) i <> 7).ToArray())
-        Dim html As String = NewClient().GetStringAsync(PageUrl).Result
+        Dim html As String = SignedInClient().GetStringAsync(PageUrl).Result
         Dim shown As Dictionary(Of String, String) = Fields(html)
         Assert.Contains("ShowError('Error','Error On Load Parameters');", html)
         Assert.Equal("130", shown("txtCrFromFour"))
@@ -36,7 +36,7 @@ Public Class LoadTests
     <Fact>
     Public Sub EmptyTableLeavesBoxesEmptyWithNoMessage()
         StoreRows()
-        Dim html As String = NewClient().GetStringAsync(PageUrl).Result
+        Dim html As String = SignedInClient().GetStringAsync(PageUrl).Result
         Assert.Equal("", Fields(html)("txtCrFromOne"))
         Assert.DoesNotContain("ShowError('", html)
     End Sub

@@ -17,7 +17,7 @@ Public Class SaveTests
     <Fact>
     Public Sub ChangedValuesAreStoredInPageOrder()
         StoreRows(AllRows(100))
-        Dim client = NewClient()
+        Dim client = SignedInClient()
         Dim html As String = client.GetStringAsync(PageUrl).Result
         Dim response As String = PostBack(client, html, Changes(AllRows(500), "true"))
         Assert.Contains("ShowError('Info','Data Updated');", response)
@@ -27,7 +27,7 @@ Public Class SaveTests
     <Fact>
     Public Sub EmptyBoxGivesWarningAndKeepsStoredRows()
         StoreRows(AllRows(100))
-        Dim client = NewClient()
+        Dim client = SignedInClient()
         Dim html As String = client.GetStringAsync(PageUrl).Result
         Dim changed As Dictionary(Of String, String) = Changes(AllRows(500), "true")
         changed("txtRKWeightageFour") = ""
@@ -39,7 +39,7 @@ Public Class SaveTests
     <Fact>
     Public Sub PostBackWithoutTriggerStoresNothingAndShowsNoMessage()
         StoreRows(AllRows(100))
-        Dim client = NewClient()
+        Dim client = SignedInClient()
         Dim html As String = client.GetStringAsync(PageUrl).Result
         Dim response As String = PostBack(client, html, Changes(AllRows(500), "True"))
         Assert.DoesNotContain("ShowError('", response)

@@ -12,7 +12,8 @@ Imports Npgsql
 ''' Drives the running site over HTTP (SITE_URL) and reads and writes its table directly.
 ''' </summary>
 Public Module Site
-    Public ReadOnly PageUrl As String = If(Environment.GetEnvironmentVariable("SITE_URL"), "http://127.0.0.1:8080") & "/PharmacyStore/StoreSupplierParameter.aspx"
+    Public ReadOnly SiteUrl As String = If(Environment.GetEnvironmentVariable("SITE_URL"), "http://127.0.0.1:8080")
+    Public ReadOnly PageUrl As String = SiteUrl & "/PharmacyStore/StoreSupplierParameter.aspx"
     Public ReadOnly Types As String() = {"CP", "DL", "QA", "RK"}
     Public ReadOnly Boxes As String() = {"Cr", "Dv", "QA", "RK"}
     Public ReadOnly Bands As String() = {"One", "Two", "Three", "Four"}
@@ -65,6 +66,17 @@ Public Module Site
 
     Public Function NewClient() As HttpClient
         Return New HttpClient(New HttpClientHandler With {.CookieContainer = New CookieContainer()})
+    End Function
+
+    ''' <summary>Posts a user id to the sign-in page, which sends the client on to the page it names.</summary>
+    Public Function SignIn(client As HttpClient, signInUrl As String) As HttpResponseMessage
+        Return client.PostAsync(signInUrl, New FormUrlEncodedContent(New Dictionary(Of String, String) From {{"UserId", "storeclerk"}})).Result
+    End Function
+
+    Public Function SignedInClient() As HttpClient
+        Dim client As HttpClient = NewClient()
+        SignIn(client, SiteUrl & "/SignIn.aspx")
+        Return client
     End Function
 
     ''' <summary>The value of every input on the page, by name.</summary>
