@@ -17,9 +17,7 @@ Public Class SaveTests
     <Fact>
     Public Sub ChangedValuesAreStoredInPageOrder()
         StoreRows(AllRows(100))
-        Dim client = SignedInClient()
-        Dim html As String = client.GetStringAsync(PageUrl).Result
-        Dim response As String = PostBack(client, html, Changes(AllRows(500), "true"))
+        Dim response As String = PostBack(Changes(AllRows(500), "true"))
         Assert.Contains("ShowError('Info','Data Updated');", response)
         Assert.Equal(AllRows(500), StoredRows())
     End Sub
@@ -27,11 +25,9 @@ Public Class SaveTests
     <Fact>
     Public Sub EmptyBoxGivesWarningAndKeepsStoredRows()
         StoreRows(AllRows(100))
-        Dim client = SignedInClient()
-        Dim html As String = client.GetStringAsync(PageUrl).Result
         Dim changed As Dictionary(Of String, String) = Changes(AllRows(500), "true")
         changed("txtRKWeightageFour") = ""
-        Dim response As String = PostBack(client, html, changed)
+        Dim response As String = PostBack(changed)
         Assert.Contains("ShowError('Warning','Error,Unable to Update Data ');", response)
         Assert.Equal(AllRows(100), StoredRows())
     End Sub
@@ -39,9 +35,7 @@ Public Class SaveTests
     <Fact>
     Public Sub PostBackWithoutTriggerStoresNothingAndShowsNoMessage()
         StoreRows(AllRows(100))
-        Dim client = SignedInClient()
-        Dim html As String = client.GetStringAsync(PageUrl).Result
-        Dim response As String = PostBack(client, html, Changes(AllRows(500), "True"))
+        Dim response As String = PostBack(Changes(AllRows(500), "True"))
         Assert.DoesNotContain("ShowError('", response)
         Assert.Equal(AllRows(100), StoredRows())
     End Sub

@@ -89,9 +89,10 @@ Public Module Site
         Return result
     End Function
 
-    ''' <summary>Posts the page back as a click on btSaveCommonParameters, with the given fields changed.</summary>
-    Public Function PostBack(client As HttpClient, html As String, changes As Dictionary(Of String, String)) As String
-        Dim form As Dictionary(Of String, String) = Fields(html)
+    ''' <summary>Opens the page signed in and posts it back as a click on btSaveCommonParameters, with the given fields changed.</summary>
+    Public Function PostBack(changes As Dictionary(Of String, String)) As String
+        Dim client As HttpClient = SignedInClient()
+        Dim form As Dictionary(Of String, String) = Fields(client.GetStringAsync(PageUrl).Result)
         For Each change As KeyValuePair(Of String, String) In changes
             form(change.Key) = change.Value
         Next
