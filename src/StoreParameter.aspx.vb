@@ -110,10 +110,10 @@ Partial Class Store_StoreParameter
     ''' reloading would overwrite the edits before the save handler reads them.
     ''' </summary>
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        ' The session check runs on every request, before any data is read or saved.
+        _genFun.CheckSession()
         If Not (Page.IsPostBack) Then
             Try
-                ' The session check runs before any data is read.
-                _genFun.CheckSession()
                 LoadParameters()
             Catch ex As Exception
                 _genFun.AddToLogFile("Method : " + MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")

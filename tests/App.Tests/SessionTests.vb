@@ -2,7 +2,7 @@ Imports System.Net
 Imports System.Net.Http
 
 ''' <summary>
-''' GenFunction.CheckSession: the page reads data only for a signed-in session.
+''' GenFunction.CheckSession: the page reads and saves data only for a signed-in session.
 ''' </summary>
 Public Class SessionTests
 
@@ -23,5 +23,16 @@ Public Class SessionTests
         Dim response As HttpResponseMessage = SignIn(client, signInUrl.AbsoluteUri)
         Assert.Equal(PageUrl, response.RequestMessage.RequestUri.AbsoluteUri)
         Assert.Equal("100", Fields(response.Content.ReadAsStringAsync().Result)("txtCrFromOne"))
+    End Sub
+
+    <Fact>
+    Public Sub SaveWithoutSignedInSessionSendsToSignInAndStoresNothing()
+        StoreRows(AllRows(100))
+        Dim form As Dictionary(Of String, String) = Fields(SignedInClient().GetStringAsync(PageUrl).Result)
+        form("hdntriggerbtnOrnot") = "true"
+        form("txtCrFromOne") = "500"
+        Dim response As HttpResponseMessage = New HttpClient(New HttpClientHandler With {.AllowAutoRedirect = False}).PostAsync(PageUrl, New FormUrlEncodedContent(form)).Result
+        Assert.Equal(HttpStatusCode.Found, response.StatusCode)
+        Assert.Equal(AllRows(100), StoredRows())
     End Sub
 End Class
