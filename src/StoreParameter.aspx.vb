@@ -15,7 +15,6 @@ Partial Class Store_StoreParameter
     ''' fields already set stay filled.
     ''' </summary>
     Private Sub LoadParameters()
-        Dim localGenFun As New GenFunction
         Try
             ' An empty table leaves every field as rendered and shows no message.
             Dim dtblPara As DataTable = _storeBLL.LoadSupplyerEvaluationParameters
