@@ -51,72 +51,59 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Function __BuildControl__control2() As HtmlTitle
-            Dim result As HtmlTitle
             Dim ctrl As HtmlTitle = New HtmlTitle()
             Dim parser As IParserAccessor = CType(ctrl, IParserAccessor)
             parser.AddParsedSubObject(New LiteralControl("Store :: Parameter Settings "))
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControl__control3() As HtmlLink
-            Dim result As HtmlLink
             Dim ctrl As HtmlLink = New HtmlLink()
             CType(ctrl, IAttributeAccessor).SetAttribute("rel", "shortcut icon")
             ' Relative hrefs resolve from the page's folder, PharmacyStore, so "../" points one
             ' level above it.
             ctrl.Href = "../Img/favicon.ico"
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControl__control4() As HtmlLink
-            Dim result As HtmlLink
             Dim ctrl As HtmlLink = New HtmlLink()
             ctrl.Href = "../css/EMRStyle.css"
             CType(ctrl, IAttributeAccessor).SetAttribute("rel", "stylesheet")
             CType(ctrl, IAttributeAccessor).SetAttribute("type", "text/css")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControl__control5() As HtmlLink
-            Dim result As HtmlLink
             Dim ctrl As HtmlLink = New HtmlLink()
             ctrl.Href = "../CSS/EMRPatientRecord.css"
             CType(ctrl, IAttributeAccessor).SetAttribute("rel", "stylesheet")
             CType(ctrl, IAttributeAccessor).SetAttribute("type", "text/css")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControl__control6() As HtmlLink
-            Dim result As HtmlLink
             Dim ctrl As HtmlLink = New HtmlLink()
             ctrl.Href = "../css/NSStyle.css"
             CType(ctrl, IAttributeAccessor).SetAttribute("rel", "stylesheet")
             CType(ctrl, IAttributeAccessor).SetAttribute("type", "text/css")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControl__control7() As HtmlLink
-            Dim result As HtmlLink
             Dim ctrl As HtmlLink = New HtmlLink()
             ctrl.Href = "../jqueryui/css/cupertino/jquery-ui-1.10.0.custom.css"
             CType(ctrl, IAttributeAccessor).SetAttribute("rel", "stylesheet")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControlHead1() As HtmlHead
-            Dim result As HtmlHead
             ' Building the head as an HtmlHead lets the page expose it as Page.Header. The title
             ' and links are added in this order and render in the same order.
             Dim headControl As HtmlHead = New HtmlHead("head")
@@ -142,8 +129,7 @@ Namespace ASP
             ' The rest of the head markup comes from the string resource, starting at offset 0
             ' with a length of 16017.
             parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(0, 16017, True))
-            result = headControl
-            Return result
+            Return headControl
         End Function
 
         ''' <summary>
@@ -152,12 +138,10 @@ Namespace ASP
         ''' </summary>
         <DebuggerNonUserCode()>
         Private Function __BuildControlscripmanager1() As ScriptManager
-            Dim result As ScriptManager
             Dim ctrl As ScriptManager = New ScriptManager()
             scripmanager1 = ctrl
             ctrl.ID = "scripmanager1"
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         ''' <summary>
@@ -167,7 +151,6 @@ Namespace ASP
         ''' </summary>
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtCrFromOne() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtCrFromOne = ctrl
             ' This binds the control to this page, so URL resolution and template-relative lookups
@@ -187,13 +170,11 @@ Namespace ASP
             ' "Weitage" for weights. CSS class selectors are case-sensitive, so the differing
             ' capitalisation has to stay exactly as written for any selector that matches it.
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "from")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtCrToOne() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtCrToOne = ctrl
             ctrl.TemplateControl = Me
@@ -203,13 +184,11 @@ Namespace ASP
             ctrl.ID = "txtCrToOne"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "To")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtCrWeightageOne() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtCrWeightageOne = ctrl
             ctrl.TemplateControl = Me
@@ -219,13 +198,11 @@ Namespace ASP
             ctrl.ID = "txtCrWeightageOne"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "Weitage")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtCrFromTwo() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtCrFromTwo = ctrl
             ctrl.TemplateControl = Me
@@ -235,13 +212,11 @@ Namespace ASP
             ctrl.ID = "txtCrFromTwo"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "from")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtCrToTwo() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtCrToTwo = ctrl
             ctrl.TemplateControl = Me
@@ -251,13 +226,11 @@ Namespace ASP
             ctrl.ID = "txtCrToTwo"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "To")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtCrWeightageTwo() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtCrWeightageTwo = ctrl
             ctrl.TemplateControl = Me
@@ -267,13 +240,11 @@ Namespace ASP
             ctrl.ID = "txtCrWeightageTwo"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "Weitage")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtCrFromThree() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtCrFromThree = ctrl
             ctrl.TemplateControl = Me
@@ -283,13 +254,11 @@ Namespace ASP
             ctrl.ID = "txtCrFromThree"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "from")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtCrToThree() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtCrToThree = ctrl
             ctrl.TemplateControl = Me
@@ -299,13 +268,11 @@ Namespace ASP
             ctrl.ID = "txtCrToThree"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "To")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtCrWeightageThree() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtCrWeightageThree = ctrl
             ctrl.TemplateControl = Me
@@ -315,13 +282,11 @@ Namespace ASP
             ctrl.ID = "txtCrWeightageThree"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "Weitage")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtCrFromFour() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtCrFromFour = ctrl
             ctrl.TemplateControl = Me
@@ -331,13 +296,11 @@ Namespace ASP
             ctrl.ID = "txtCrFromFour"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "from")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtCrToFour() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtCrToFour = ctrl
             ctrl.TemplateControl = Me
@@ -347,13 +310,11 @@ Namespace ASP
             ctrl.ID = "txtCrToFour"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "To")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtCrWeightageFour() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtCrWeightageFour = ctrl
             ctrl.TemplateControl = Me
@@ -363,8 +324,7 @@ Namespace ASP
             ctrl.ID = "txtCrWeightageFour"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "Weitage")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         ''' <summary>
@@ -373,7 +333,6 @@ Namespace ASP
         ''' </summary>
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtDvFromOne() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtDvFromOne = ctrl
             ctrl.TemplateControl = Me
@@ -383,13 +342,11 @@ Namespace ASP
             ctrl.ID = "txtDvFromOne"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "from")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtDvToOne() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtDvToOne = ctrl
             ctrl.TemplateControl = Me
@@ -399,13 +356,11 @@ Namespace ASP
             ctrl.ID = "txtDvToOne"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "To")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtDvWeightageOne() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtDvWeightageOne = ctrl
             ctrl.TemplateControl = Me
@@ -415,13 +370,11 @@ Namespace ASP
             ctrl.ID = "txtDvWeightageOne"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "Weitage")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtDvFromTwo() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtDvFromTwo = ctrl
             ctrl.TemplateControl = Me
@@ -431,13 +384,11 @@ Namespace ASP
             ctrl.ID = "txtDvFromTwo"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "from")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtDvToTwo() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtDvToTwo = ctrl
             ctrl.TemplateControl = Me
@@ -447,13 +398,11 @@ Namespace ASP
             ctrl.ID = "txtDvToTwo"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "To")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtDvWeightageTwo() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtDvWeightageTwo = ctrl
             ctrl.TemplateControl = Me
@@ -463,13 +412,11 @@ Namespace ASP
             ctrl.ID = "txtDvWeightageTwo"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "Weitage")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtDvFromThree() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtDvFromThree = ctrl
             ctrl.TemplateControl = Me
@@ -479,13 +426,11 @@ Namespace ASP
             ctrl.ID = "txtDvFromThree"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "from")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtDvToThree() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtDvToThree = ctrl
             ctrl.TemplateControl = Me
@@ -495,13 +440,11 @@ Namespace ASP
             ctrl.ID = "txtDvToThree"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "To")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtDvWeightageThree() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtDvWeightageThree = ctrl
             ctrl.TemplateControl = Me
@@ -511,13 +454,11 @@ Namespace ASP
             ctrl.ID = "txtDvWeightageThree"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "Weitage")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtDvFromFour() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtDvFromFour = ctrl
             ctrl.TemplateControl = Me
@@ -527,13 +468,11 @@ Namespace ASP
             ctrl.ID = "txtDvFromFour"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "from")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtDvToFour() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtDvToFour = ctrl
             ctrl.TemplateControl = Me
@@ -543,13 +482,11 @@ Namespace ASP
             ctrl.ID = "txtDvToFour"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "To")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtDvWeightageFour() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtDvWeightageFour = ctrl
             ctrl.TemplateControl = Me
@@ -559,8 +496,7 @@ Namespace ASP
             ctrl.ID = "txtDvWeightageFour"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "Weitage")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         ''' <summary>
@@ -568,7 +504,6 @@ Namespace ASP
         ''' </summary>
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtQAFromOne() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtQAFromOne = ctrl
             ctrl.TemplateControl = Me
@@ -578,13 +513,11 @@ Namespace ASP
             ctrl.ID = "txtQAFromOne"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "from")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtQAToOne() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtQAToOne = ctrl
             ctrl.TemplateControl = Me
@@ -594,13 +527,11 @@ Namespace ASP
             ctrl.ID = "txtQAToOne"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "To")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtQAWeightageOne() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtQAWeightageOne = ctrl
             ctrl.TemplateControl = Me
@@ -610,13 +541,11 @@ Namespace ASP
             ctrl.ID = "txtQAWeightageOne"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "Weitage")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtQAFromTwo() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtQAFromTwo = ctrl
             ctrl.TemplateControl = Me
@@ -626,13 +555,11 @@ Namespace ASP
             ctrl.ID = "txtQAFromTwo"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "from")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtQAToTwo() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtQAToTwo = ctrl
             ctrl.TemplateControl = Me
@@ -642,13 +569,11 @@ Namespace ASP
             ctrl.ID = "txtQAToTwo"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "To")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtQAWeightageTwo() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtQAWeightageTwo = ctrl
             ctrl.TemplateControl = Me
@@ -658,13 +583,11 @@ Namespace ASP
             ctrl.ID = "txtQAWeightageTwo"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "Weitage")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtQAFromThree() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtQAFromThree = ctrl
             ctrl.TemplateControl = Me
@@ -674,13 +597,11 @@ Namespace ASP
             ctrl.ID = "txtQAFromThree"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "from")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtQAToThree() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtQAToThree = ctrl
             ctrl.TemplateControl = Me
@@ -690,13 +611,11 @@ Namespace ASP
             ctrl.ID = "txtQAToThree"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "To")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtQAWeightageThree() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtQAWeightageThree = ctrl
             ctrl.TemplateControl = Me
@@ -706,13 +625,11 @@ Namespace ASP
             ctrl.ID = "txtQAWeightageThree"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "Weitage")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtQAFromFour() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtQAFromFour = ctrl
             ctrl.TemplateControl = Me
@@ -722,13 +639,11 @@ Namespace ASP
             ctrl.ID = "txtQAFromFour"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "from")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtQAToFour() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtQAToFour = ctrl
             ctrl.TemplateControl = Me
@@ -738,13 +653,11 @@ Namespace ASP
             ctrl.ID = "txtQAToFour"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "To")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtQAWeightageFour() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtQAWeightageFour = ctrl
             ctrl.TemplateControl = Me
@@ -754,8 +667,7 @@ Namespace ASP
             ctrl.ID = "txtQAWeightageFour"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "Weitage")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         ''' <summary>
@@ -764,7 +676,6 @@ Namespace ASP
         ''' </summary>
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtRKFromOne() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtRKFromOne = ctrl
             ctrl.TemplateControl = Me
@@ -774,13 +685,11 @@ Namespace ASP
             ctrl.ID = "txtRKFromOne"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "from")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtRKToOne() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtRKToOne = ctrl
             ctrl.TemplateControl = Me
@@ -790,13 +699,11 @@ Namespace ASP
             ctrl.ID = "txtRKToOne"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "To")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtRKWeightageOne() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtRKWeightageOne = ctrl
             ctrl.TemplateControl = Me
@@ -806,13 +713,11 @@ Namespace ASP
             ctrl.ID = "txtRKWeightageOne"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "Weitage")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtRKFromTwo() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtRKFromTwo = ctrl
             ctrl.TemplateControl = Me
@@ -822,13 +727,11 @@ Namespace ASP
             ctrl.ID = "txtRKFromTwo"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "from")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtRKToTwo() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtRKToTwo = ctrl
             ctrl.TemplateControl = Me
@@ -838,13 +741,11 @@ Namespace ASP
             ctrl.ID = "txtRKToTwo"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "To")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtRKWeightageTwo() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtRKWeightageTwo = ctrl
             ctrl.TemplateControl = Me
@@ -854,13 +755,11 @@ Namespace ASP
             ctrl.ID = "txtRKWeightageTwo"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "Weitage")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtRKFromThree() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtRKFromThree = ctrl
             ctrl.TemplateControl = Me
@@ -870,13 +769,11 @@ Namespace ASP
             ctrl.ID = "txtRKFromThree"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "from")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtRKToThree() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtRKToThree = ctrl
             ctrl.TemplateControl = Me
@@ -886,13 +783,11 @@ Namespace ASP
             ctrl.ID = "txtRKToThree"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "To")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtRKWeightageThree() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtRKWeightageThree = ctrl
             ctrl.TemplateControl = Me
@@ -902,13 +797,11 @@ Namespace ASP
             ctrl.ID = "txtRKWeightageThree"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "Weitage")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtRKFromFour() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtRKFromFour = ctrl
             ctrl.TemplateControl = Me
@@ -918,13 +811,11 @@ Namespace ASP
             ctrl.ID = "txtRKFromFour"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "from")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtRKToFour() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtRKToFour = ctrl
             ctrl.TemplateControl = Me
@@ -934,13 +825,11 @@ Namespace ASP
             ctrl.ID = "txtRKToFour"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "To")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControltxtRKWeightageFour() As HtmlInputText
-            Dim result As HtmlInputText
             Dim ctrl As HtmlInputText = New HtmlInputText()
             txtRKWeightageFour = ctrl
             ctrl.TemplateControl = Me
@@ -950,8 +839,7 @@ Namespace ASP
             ctrl.ID = "txtRKWeightageFour"
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 75px; text-align: right")
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "Weitage")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         ''' <summary>
@@ -961,7 +849,6 @@ Namespace ASP
         ''' </summary>
         <DebuggerNonUserCode()>
         Private Function __BuildControlbtSaveCommonParameters() As Button
-            Dim result As Button
             Dim ctrl As Button = New Button()
             btSaveCommonParameters = ctrl
             ctrl.TemplateControl = Me
@@ -972,8 +859,7 @@ Namespace ASP
             ' display: none hides the button but keeps it in the page. It can still submit when it
             ' is clicked from script, but users cannot click it directly.
             CType(ctrl, IAttributeAccessor).SetAttribute("Style", "padding: 5px; height: 37px; width: 100px; display: none")
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         ''' <summary>
@@ -1156,7 +1042,6 @@ Namespace ASP
 
         <DebuggerNonUserCode()>
         Private Function __BuildControlUpdParameter() As UpdatePanel
-            Dim result As UpdatePanel
             Dim ctrl As UpdatePanel = New UpdatePanel()
             UpdParameter = ctrl
             ' The panel builds its contents from this template when it instantiates the template,
@@ -1166,28 +1051,24 @@ Namespace ASP
             ctrl.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf __BuildControl__control8))
             ' This is the inline style on the panel's wrapper element. height: 92% resolves
             ' against the parent's height, so it only takes effect when the parent has a defined
-            ' height. Where the UpdatePanel does not implement IAttributeAccessor (Mono) the
-            ' style is left out.
+            ' height. The cast goes through Object, so that where the UpdatePanel does not implement
+            ' IAttributeAccessor (Mono) the style is left out.
             TryCast(CObj(ctrl), IAttributeAccessor)?.SetAttribute("style", "width: 100%; box-sizing:border-box; height:92%; padding:0px;")
             ctrl.ID = "UpdParameter"
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControlhdntriggerbtnOrnot() As HtmlInputHidden
-            Dim result As HtmlInputHidden
             Dim ctrl As HtmlInputHidden = New HtmlInputHidden()
             hdntriggerbtnOrnot = ctrl
             CType(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
             ctrl.ID = "hdntriggerbtnOrnot"
-            result = ctrl
-            Return result
+            Return ctrl
         End Function
 
         <DebuggerNonUserCode()>
         Private Function __BuildControlform1() As HtmlForm
-            Dim result As HtmlForm
             ' This single server form carries every input and the hidden field on postback.
             Dim formControl As HtmlForm = New HtmlForm()
             form1 = formControl
@@ -1214,8 +1095,7 @@ Namespace ASP
             hiddenControl = __BuildControlhdntriggerbtnOrnot()
             parser.AddParsedSubObject(hiddenControl)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "    "))
-            result = formControl
-            Return result
+            Return formControl
         End Function
 
         <DebuggerNonUserCode()>
